@@ -60,7 +60,7 @@ Public Enum ODList As UInteger
     LOGcmd_FSM = 2105344
     LOGcmd_ChCnt = 2105600
     ''' <summary>
-    ''' The eight channel sources are sub-indices 1 to 8 of index &amp;H2029, so channel n is at
+    ''' The eight channel sources are sub-indices 1 to 8 of index &amp;H2022, so channel n is at
     ''' sub-index n + 1.
     ''' </summary>
     LOGcmd_ChSrc0 = 2105857
@@ -710,7 +710,7 @@ Public Enum ODList As UInteger
     MtrStuckBackVel = 3316480
     MtrStuckBackPrd = 3316736
     ''' <summary>
-    ''' PosUPP and PosOPP are sub-indices 1 and 2 of one index, &amp;H3295.
+    ''' PosUPP and PosOPP are sub-indices 1 and 2 of one index, &amp;H329D.
     ''' </summary>
     MCP1_CF_PosUPP = 3316993
     MCP1_CF_PosOPP = 3316994
