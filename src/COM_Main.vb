@@ -15,6 +15,8 @@ Public Class COM_Main
         Public StopBit As Integer
     End Structure
     Public DebugMsg_Flag As Boolean = False
+    ''' <summary>Where StartTCPServer sends the heartbeat-buffer packets by UDP (port tcpPort + 1).</summary>
+    Public UDP_Address As String = "192.168.3.255"
     Public COM_State As ComState = ComState.Disconnect
     Public driverStatusFlag As Boolean = False
 
@@ -194,7 +196,7 @@ Public Class COM_Main
         Try
             mTcpServer = New TcpListener(IPAddress.Any, port)
             udp = New UdpClient
-            groupEP = New IPEndPoint(IPAddress.Parse("192.168.3.255"), port + 1)
+            groupEP = New IPEndPoint(IPAddress.Parse(UDP_Address), port + 1)
 
         Catch ex As Exception
             MsgBox("Unable to start server.")
@@ -631,6 +633,8 @@ Public Class COM_Main
 
         While True
             If COM_State <> COM_Main.ComState.Connect Then
+                '客户端已关闭
+                If IsNothing(udp) Then Return
             Else
                 Try
                     Dim group As Byte() = udp.Receive(groupEP)
