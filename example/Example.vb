@@ -1,6 +1,9 @@
 ''' <summary>
-''' The library's example: reads (and, given VALUE, first writes) one object of the drive.
+''' The library's example: reads (and, given VALUE, first writes) one object of the drive over
+''' the serial link or through a TCP bridge, or runs that bridge until Enter or end of input.
 '''   Example serial PORT OBJECT [VALUE]
+'''   Example server PORT TCPPORT UDPADDRESS
+'''   Example client HOST TCPPORT OBJECT [VALUE]
 ''' OBJECT is an ODList member name. Prints each event and each packet that the link raises.
 ''' </summary>
 Module Example
@@ -8,9 +11,14 @@ Module Example
         Inherits COM_Main
         ''' <summary>Packets other than the heartbeat buffer (&amp;H2054), in order of arrival.</summary>
         Public ReadOnly Answers As New BlockingCollection(Of RX_Pkt)
+        Public ReadOnly Connected As New ManualResetEvent(False)
+        Public ReadOnly Heartbeat As New ManualResetEvent(False)
 
         Public Sub New()
-            AddHandler ConnectStatusChanged, Sub(flag) Console.WriteLine("ConnectStatusChanged " & flag)
+            AddHandler ConnectStatusChanged, Sub(flag)
+                                                 Console.WriteLine("ConnectStatusChanged " & flag)
+                                                 If flag Then Connected.Set()
+                                             End Sub
             AddHandler DriverStatusChanged, Sub(flag, manualClose) Console.WriteLine("DriverStatusChanged " & flag & " " & manualClose)
             AddHandler TCPStatus, Sub(flag) Console.WriteLine("TCPStatus " & flag)
             AddHandler NewPktReceived, AddressOf Link_NewPktReceived
@@ -18,7 +26,11 @@ Module Example
 
         Private Sub Link_NewPktReceived(Packet As RX_Pkt)
             Console.WriteLine(Packet.ToString())
-            If Not (Packet.MSB = &H20 AndAlso Packet.LSB = &H54) Then Answers.Add(Packet)
+            If Packet.MSB = &H20 AndAlso Packet.LSB = &H54 Then
+                Heartbeat.Set()
+            Else
+                Answers.Add(Packet)
+            End If
         End Sub
 
         Protected Overrides Sub OnCOM_MSG(Message As String)
@@ -27,20 +39,48 @@ Module Example
     End Class
 
     Function Main(args As String()) As Integer
-        If args.Length < 3 OrElse args(0) <> "serial" Then
+        Dim link As New DriveLink
+        Dim mode As String = If(args.Length > 0, args(0), "")
+        If mode = "serial" AndAlso args.Length >= 3 Then
+            Try
+                link.COM_Open(Para(args(1)))
+            Catch ex As Exception
+                Console.WriteLine("Refused: " & args(1) & " (" & ex.Message & ")")
+                Return 1
+            End Try
+            Access(link, args(2), If(args.Length > 3, args(3), Nothing))
+            link.COM_Close(True)
+        ElseIf mode = "server" AndAlso args.Length >= 4 Then
+            link.UDP_Address = args(3)
+            link.StartTCPServer(Para(args(1)), CInt(args(2)))
+            Console.ReadLine()
+            link.CloseTCPServer()
+        ElseIf mode = "client" AndAlso args.Length >= 4 Then
+            Try
+                link.StartTCPClient(args(1), CInt(args(2)))
+            Catch ex As Exception
+                Console.WriteLine("Refused: " & args(1) & ":" & args(2) & " (" & ex.Message & ")")
+                Return 1
+            End Try
+            If Not link.Connected.WaitOne(3000) Then
+                Console.WriteLine("Refused by the bridge")
+                link.CloseTCPClient()
+                Return 1
+            End If
+            Access(link, args(3), If(args.Length > 4, args(4), Nothing))
+            If Not link.Heartbeat.WaitOne(5000) Then Console.WriteLine("No heartbeat-buffer packet")
+            link.CloseTCPClient()
+        Else
             Console.WriteLine("Example serial PORT OBJECT [VALUE]")
+            Console.WriteLine("Example server PORT TCPPORT UDPADDRESS")
+            Console.WriteLine("Example client HOST TCPPORT OBJECT [VALUE]")
             Return 2
         End If
-        Dim link As New DriveLink
-        Try
-            link.COM_Open(New COM_Main.RS232_Para With {.Boudrate = 115200, .PortName = args(1), .DataBit = 8, .ParBit = 0, .StopBit = 1})
-        Catch ex As Exception
-            Console.WriteLine("Refused: " & args(1) & " (" & ex.Message & ")")
-            Return 1
-        End Try
-        Access(link, args(2), If(args.Length > 3, args(3), Nothing))
-        link.COM_Close(True)
         Return 0
+    End Function
+
+    Private Function Para(portName As String) As COM_Main.RS232_Para
+        Return New COM_Main.RS232_Para With {.Boudrate = 115200, .PortName = portName, .DataBit = 8, .ParBit = 0, .StopBit = 1}
     End Function
 
     ''' <summary>Looks OBJECT up in the object dictionary, writes VALUE when given, then reads it back.</summary>
