@@ -1,3 +1,6 @@
+' The links share COM_Main.Heartbeat_T, so the tests that open one run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>A caller's link: records each event, OnCOM_MSG message and packet that COM_Main raises.</summary>
 Friend Class TestLink
     Inherits COM_Main
