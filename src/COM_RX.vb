@@ -54,7 +54,7 @@ Public Class COM_RX
             End If
             buffer.RemoveRange(0, start)
             If buffer.Count < 7 Then Return
-            Dim frameLen As Integer = 7 + BitConverter.ToUInt16(buffer.ToArray(), 5)
+            Dim frameLen As Integer = 7 + buffer(5) + buffer(6) * 256
             If buffer.Count < frameLen Then Return
             Dim packet As New COM_Main.RX_Pkt(buffer.GetRange(1, frameLen - 1).ToArray())
             buffer.RemoveRange(0, frameLen)
