@@ -106,17 +106,19 @@ Module Example
 
     ''' <summary>VALUE little-endian in the size of the DataType; a string type as ASCII.</summary>
     Private Function Encode(value As String, type As Table.DType) As Byte()
+        Dim size As Integer
         Select Case type
             Case Table.DType.Datatype_u8, Table.DType.Datatype_i8, Table.DType.Datatype_Char
-                Return BitConverter.GetBytes(CLng(value)).Take(1).ToArray()
+                size = 1
             Case Table.DType.Datatype_u16, Table.DType.Datatype_i16
-                Return BitConverter.GetBytes(CLng(value)).Take(2).ToArray()
+                size = 2
             Case Table.DType.Datatype_u32, Table.DType.Datatype_i32
-                Return BitConverter.GetBytes(CLng(value)).Take(4).ToArray()
+                size = 4
             Case Table.DType.Datatype_float
                 Return BitConverter.GetBytes(CSng(value))
             Case Else
                 Return Encoding.ASCII.GetBytes(value)
         End Select
+        Return BitConverter.GetBytes(CLng(value)).Take(size).ToArray()
     End Function
 End Module
