@@ -197,14 +197,13 @@ Public Class COM_Main
             mTcpServer = New TcpListener(IPAddress.Any, port)
             udp = New UdpClient
             groupEP = New IPEndPoint(IPAddress.Parse(UDP_Address), port + 1)
-
+            mTcpServer.Start()
         Catch ex As Exception
+            COM_Close(True)
             MsgBox("Unable to start server.")
             Return
         End Try
         COM_Type = ComType.TCP_Server
-
-        mTcpServer.Start()
 
         mProcessThread = New Thread(AddressOf serverHandling)
         mProcessThread.IsBackground = True
@@ -240,6 +239,7 @@ Public Class COM_Main
             Heartbeat_T = 0
             '初始化worker线程
             Dim dumTAsk As New Thread(AddressOf UdpReceiving)
+            dumTAsk.IsBackground = True
             dumTAsk.Start()
             timer1.Start()
         Catch ex As Exception
@@ -442,6 +442,8 @@ Public Class COM_Main
     Public Sub SendData(ByVal databuff() As Byte)
         Select Case COM_Type
             Case ComType.RS232, ComType.TCP_Server
+                '串口已关闭
+                If IsNothing(TX) Then Return
                 SyncLock TX
                     TX.SendData(databuff)
                     Thread.Sleep(1)
@@ -532,6 +534,7 @@ Public Class COM_Main
             SerialPort1.StopBits = Stopbit(RSPbuf.StopBit)
         Catch ex As Exception
             OnCOM_MSG("Set RS232 Parameter ERROR")
+            Throw
         End Try
     End Sub
 
@@ -635,6 +638,7 @@ Public Class COM_Main
             If COM_State <> COM_Main.ComState.Connect Then
                 '客户端已关闭
                 If IsNothing(udp) Then Return
+                Thread.Sleep(50)
             Else
                 Try
                     Dim group As Byte() = udp.Receive(groupEP)

@@ -17,6 +17,13 @@ Public Class BridgeTests
     Public Sub BridgeCarriesFramesAndPacketsBetweenClientAndDrive()
         Using cable As New VirtualCable
             Dim server As New TestLink With {.UDP_Address = "127.0.0.1"}
+            Dim busy As New TcpListener(IPAddress.Any, TcpPort + 2)
+            busy.Start()
+            Try
+                server.StartTCPServer(TestLink.Para(cable.PortName), TcpPort + 2)
+            Catch ex As Exception
+            End Try
+            busy.Stop()
             server.StartTCPServer(TestLink.Para(cable.PortName), TcpPort)
             Assert.True(server.WaitFor("TCP True"))
 
@@ -52,5 +59,23 @@ Public Class BridgeTests
             Assert.Equal(COM_Main.ComState.Disconnect, server.COM_State)
             third.Close()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefusedClientWaitsIdleUntilClosed()
+        Dim bridge As New TcpListener(IPAddress.Loopback, TcpPort + 4)
+        bridge.Start()
+        Dim client As New TestLink
+        client.StartTCPClient("127.0.0.1", TcpPort + 4)
+        Using accepted As TcpClient = bridge.AcceptTcpClient()
+            Dim refusal As Byte() = New COM_Main.RX_Pkt(COM_Main.ComState.ConnectError).GetBytes()
+            accepted.GetStream().Write(refusal, 0, refusal.Length)
+            Thread.Sleep(500)
+            Dim cpu As TimeSpan = Process.GetCurrentProcess().TotalProcessorTime
+            Thread.Sleep(1000)
+            Assert.InRange((Process.GetCurrentProcess().TotalProcessorTime - cpu).TotalMilliseconds, 0, 500)
+        End Using
+        client.CloseTCPClient()
+        bridge.Stop()
     End Sub
 End Class

@@ -58,6 +58,7 @@ Public Class SerialLinkTests
             cable.Unplug()
             Assert.True(link.WaitFor("Driver False False"))
             Assert.True(link.WaitFor(cable.PortName & " disconnect"))
+            link.SendData({&H3A, &H60, &H7C, &H0, &H1, &H0})
         End Using
 
         Using cable As New VirtualCable
