@@ -763,9 +763,8 @@ Partial Public Class Table
         Index_LUT(index).AccessTypes(0) = R_WType.ReadWrite
 
         index = 8384
-        ' 255 is the largest value the Byte entrysize can hold, so ReDim gives 256 slots here.
-        ' Slots 0 to 8 are assigned below, and only 5 and 8 are read-write.
-        entrysize = 255
+        ' Slots 0 to 8, all assigned below; only 5 and 8 are read-write.
+        entrysize = 8
         Index_LUT(index).Name = "LSS_Status"
         Index_LUT(index).ObjectCode = OBType.RECORD
         Index_LUT(index).EntrySize = entrysize

@@ -425,7 +425,7 @@ Partial Public Class Table
         Index_LUT(ind).EntrySize = len
         ReDim Index_LUT(ind).DataType(len)
         ReDim Index_LUT(ind).AccessTypes(len)
-        Index_LUT(ind).DataType(0) = Table.DType.Datatype_u8 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
+        Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
         Index_LUT(ind).DataType(1) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(1) = Table.R_WType.ReadWrite
         Index_LUT(ind).DataType(2) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(2) = Table.R_WType.ReadWrite
         Index_LUT(ind).DataType(3) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(3) = Table.R_WType.ReadWrite

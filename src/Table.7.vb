@@ -593,7 +593,7 @@ Partial Public Class Table
         ReDim Index_LUT(AccessIndex).DataType(AccessSub)
         ReDim Index_LUT(AccessIndex).AccessTypes(AccessSub)
         Index_LUT(AccessIndex).DataType(0) = DType.Datatype_u32
-        Index_LUT(AccessIndex).AccessTypes(0) = R_WType.ReadOnly
+        Index_LUT(AccessIndex).AccessTypes(0) = R_WType.ReadWrite
 
         AccessIndex = &H60FF     '24831
         AccessSub = 0

@@ -19,6 +19,7 @@ Public Class DictionaryTests
         Assert.Equal(Table.OBType.VAR, homeOffset.ObjectCode)
         Assert.Equal({Table.DType.Datatype_i32}, homeOffset.DataType)
         Assert.Equal({Table.R_WType.ReadWrite}, homeOffset.AccessTypes)
+        Assert.Equal({Table.R_WType.ReadWrite}, Table.Instance.Index_LUT(&H60FE).AccessTypes)
 
         Dim saveParam As Table.CELL = Table.Instance.Index_LUT(&H1010)
         Assert.Equal(Table.OBType.ARRAY, saveParam.ObjectCode)
