@@ -239,7 +239,6 @@ Public Class COM_Main
             Heartbeat_T = 0
             '初始化worker线程
             Dim dumTAsk As New Thread(AddressOf UdpReceiving)
-            dumTAsk.IsBackground = True
             dumTAsk.Start()
             timer1.Start()
         Catch ex As Exception
