@@ -164,7 +164,7 @@ Public Class COM_Main
             Initial_Thread(COM_Type)
         Catch ex As UnauthorizedAccessException
             COM_Type = ComType.None
-            COM_State = (ComState.ConnectError)
+            COM_State = ComState.ConnectError
             OnCOM_MSG(Param.PortName & " is already open by other program")
         Catch ex As Exception
             COM_Type = ComType.None
@@ -238,8 +238,8 @@ Public Class COM_Main
             groupEP = New IPEndPoint(IPAddress.Any, port + 1)
             Heartbeat_T = 0
             '初始化worker线程
-            Dim dumTAsk As New Thread(AddressOf UdpReceiving)
-            dumTAsk.Start()
+            Dim udpThread As New Thread(AddressOf UdpReceiving)
+            udpThread.Start()
             timer1.Start()
         Catch ex As Exception
             If Not IsNothing(mTcpClient) Then
@@ -556,7 +556,7 @@ Public Class COM_Main
             SerialPort1.DiscardOutBuffer()
             SerialPort1.Close()
 
-            COM_State = (ComState.Disconnect)
+            COM_State = ComState.Disconnect
         Catch ex As Exception
             OnCOM_MSG("SerialPort Close exception")
         Finally
@@ -640,8 +640,8 @@ Public Class COM_Main
                 Thread.Sleep(50)
             Else
                 Try
-                    Dim group As Byte() = udp.Receive(groupEP)
-                    Dim p As RX_Pkt = New RX_Pkt(group)
+                    Dim datagram As Byte() = udp.Receive(groupEP)
+                    Dim p As RX_Pkt = New RX_Pkt(datagram)
 
                     OnNewPktReceived(p)
                 Catch ex As Exception
