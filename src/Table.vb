@@ -10,8 +10,7 @@ Partial Public Class Table
     Public Sub Reload(Index As UInt16, cell As CELL)
         ' Only the five indexes 0x6060, 0x6061, 0x6098, 0x2005 and 0x2006 can be replaced; a call
         ' with any other index returns silently and changes nothing.
-        Dim flag As Boolean = ((Index <> 24672) And (Index <> 24728) And (Index <> 24673) And (Index <> 8198) And (Index <> 8197))
-        If flag Then Return
+        If Index <> &H6060 And Index <> &H6098 And Index <> &H6061 And Index <> &H2006 And Index <> &H2005 Then Return
         ' Replacements through this method are serialized on the table array itself.
         SyncLock Index_LUT
             Index_LUT(Index) = cell
