@@ -8,7 +8,7 @@ Partial Public Class Table
     Private Sub Table2200()
         Dim Index As UInt16
         Dim len As Byte
-        Dim n, PT As Integer
+        Dim PT As Integer
 
         Index = &H2200
         ' len is a Byte, so an entry count above 255 cannot be stored here.
