@@ -6,10 +6,7 @@ Partial Public Class Table
     ''' touched and keep whatever Index_LUT already held.
     ''' </summary>
     Private Sub Table3200()
-        ' UShort covers the whole 16-bit object index range. The literals assigned to it carry the
-        ' S suffix, which makes them Short constants. That works here only because every index in
-        ' this block is below &H8000. An index of &H8000 or above written with S would be negative
-        ' and would not convert to UShort.
+        ' UShort covers the whole 16-bit object index range.
         Dim ind As UShort
         ' len holds the highest sub-index, not the number of slots. Because it is a Byte, an entry
         ' can describe at most sub-indices 0 to 255. HmErrCodeString_LUT already uses 255, so a
@@ -17,7 +14,7 @@ Partial Public Class Table
         Dim len As Byte
 
         '=== 3200: Auxiliary Velocity Feedback
-        ind = &H3200S
+        ind = &H3200
         ' For a VAR, len 0 makes the ReDim calls create arrays with only slot 0. That slot carries
         ' the type and access of the value itself.
         len = 0
@@ -33,7 +30,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3201S
+        ind = &H3201
         len = 0
         Index_LUT(ind).Name = "AuxRefMode"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -42,7 +39,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3202S
+        ind = &H3202
         len = 0
         Index_LUT(ind).Name = "AuxEncMlt"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -51,7 +48,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3203S
+        ind = &H3203
         len = 0
         Index_LUT(ind).Name = "AuxEncDiv"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -60,7 +57,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3204S
+        ind = &H3204
         len = 0
         Index_LUT(ind).Name = "Volt2PosMlt"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -69,7 +66,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3205S
+        ind = &H3205
         len = 0
         Index_LUT(ind).Name = "Volt2VelMlt"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -78,7 +75,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3206S
+        ind = &H3206
         len = 0
         Index_LUT(ind).Name = "Volt2CurMlt"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -87,7 +84,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3207S
+        ind = &H3207
         len = 0
         Index_LUT(ind).Name = "Volt2RefDeadband"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -96,7 +93,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3208S
+        ind = &H3208
         len = 0
         Index_LUT(ind).Name = "AuxLPFCoeffee"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -107,7 +104,7 @@ Partial Public Class Table
 
         ' The motor data group starts at 0x3210. The autotuner group starts at 0x3220 and the
         ' control loop group at 0x3230, each leaving unused indices before it.
-        ind = &H3210S
+        ind = &H3210
         len = 0
         Index_LUT(ind).Name = "MotorSpec.EncRes"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -116,7 +113,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3211S
+        ind = &H3211
         len = 0
         Index_LUT(ind).Name = "MotorSpec.LoadMass"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -125,7 +122,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3212S
+        ind = &H3212
         len = 0
         Index_LUT(ind).Name = "MotorSpec.Resistance"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -134,7 +131,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3213S
+        ind = &H3213
         len = 0
         Index_LUT(ind).Name = "MotorSpec.Inductance"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -143,7 +140,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3214S
+        ind = &H3214
         len = 0
         Index_LUT(ind).Name = "MotorSpec.KBEMF"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -152,7 +149,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3220S
+        ind = &H3220
         len = 0
         Index_LUT(ind).Name = "Autotuner.PosOffset"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -161,7 +158,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3221S
+        ind = &H3221
         len = 0
         Index_LUT(ind).Name = "Autotuner.VelOffset"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -170,7 +167,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3222S
+        ind = &H3222
         len = 0
         Index_LUT(ind).Name = "Autotuner.CurOffset"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -179,7 +176,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3223S
+        ind = &H3223
         len = 0
         Index_LUT(ind).Name = "Autotuner.PosSetFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -188,7 +185,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3224S
+        ind = &H3224
         len = 0
         Index_LUT(ind).Name = "Autotuner.VelSetFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -197,7 +194,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3225S
+        ind = &H3225
         len = 0
         Index_LUT(ind).Name = "Autotuner.CurSetFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -206,7 +203,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3226S
+        ind = &H3226
         len = 0
         Index_LUT(ind).Name = "Autotuner.PosMaxFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -215,7 +212,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3227S
+        ind = &H3227
         len = 0
         Index_LUT(ind).Name = "Autotuner.VelMaxFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -224,7 +221,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3228S
+        ind = &H3228
         len = 0
         Index_LUT(ind).Name = "Autotuner.CurMaxFreq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -233,7 +230,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3230S
+        ind = &H3230
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CurKp"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -242,7 +239,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3231S
+        ind = &H3231
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CurKi"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -251,7 +248,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3232S
+        ind = &H3232
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CurKpRFF"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -260,7 +257,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3233S
+        ind = &H3233
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CurKpBEMF"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -269,7 +266,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3234S
+        ind = &H3234
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CurGSFactor"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -278,7 +275,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3235S
+        ind = &H3235
         len = 0
         Index_LUT(ind).Name = "Regen. Break current limit"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -287,7 +284,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3239S
+        ind = &H3239
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.PrflVelKpFF"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -296,7 +293,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H323AS
+        ind = &H323A
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.VelKpVI"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -305,7 +302,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H323BS
+        ind = &H323B
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.VelKPAI"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -315,7 +312,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Filter coefficients
-        ind = &H3240S
+        ind = &H3240
         ' FltVel2Cur[k] takes three consecutive indices starting at 0x3241 + 3 * k, in the order
         ' Freq, Damping, Type. For k = 2 that gives 0x3247, 0x3248 and 0x3249. Filters k = 3 and k
         ' = 4 would still fit below 0x3250, but k = 5 would start at 0x3250, which VelPosPISet[0]
@@ -329,7 +326,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Cnt = 0
-        ind = &H3241S
+        ind = &H3241
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[0].Freq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -338,7 +335,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3242S
+        ind = &H3242
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[0].Damping"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -347,7 +344,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3243S
+        ind = &H3243
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[0].Type"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -357,7 +354,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Cnt = 1
-        ind = &H3244S
+        ind = &H3244
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[1].Freq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -366,7 +363,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3245S
+        ind = &H3245
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[1].Damping"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -375,7 +372,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3246S
+        ind = &H3246
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[1].Type"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -385,7 +382,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Cnt = 2
-        ind = &H3247S
+        ind = &H3247
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[2].Freq"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -394,7 +391,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3248S
+        ind = &H3248
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[2].Damping"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -403,7 +400,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3249S
+        ind = &H3249
         len = 0
         Index_LUT(ind).Name = "FltVel2Cur[2].Type"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -414,7 +411,7 @@ Partial Public Class Table
 
         'VelPosPI Set
         '[0]
-        ind = &H3250S
+        ind = &H3250
         ' For an ARRAY, ReDim(7) creates slots 0 to 7. Slot 0 describes the read-only sub-index 0
         ' entry, and slots 1 to 7 describe the seven float elements. EntrySize therefore equals
         ' the element count, 7, not the slot count, 8. Sets 0, 1 and 2 sit at 0x3250 + n and share
@@ -435,7 +432,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(7) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(7) = Table.R_WType.ReadWrite
 
         '[1]
-        ind = &H3251S
+        ind = &H3251
         len = 7
         Index_LUT(ind).Name = "VelPosPISet[1]"
         Index_LUT(ind).ObjectCode = Table.OBType.ARRAY
@@ -452,7 +449,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(7) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(7) = Table.R_WType.ReadWrite
 
         '[2]
-        ind = &H3252S
+        ind = &H3252
         len = 7
         Index_LUT(ind).Name = "VelPosPISet[2]"
         Index_LUT(ind).ObjectCode = Table.OBType.ARRAY
@@ -470,7 +467,7 @@ Partial Public Class Table
 
         ' Indices 0x3253 to 0x3257, between the last VelPosPISet and this entry, are not filled
         ' here.
-        ind = &H3258S
+        ind = &H3258
         len = 0
         Index_LUT(ind).Name = "CtrlLoop.CtrlBits"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -479,7 +476,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3259S
+        ind = &H3259
         len = 0
         Index_LUT(ind).Name = "VelGSFactor"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -489,7 +486,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Gain Switch parameters
-        ind = &H3260S
+        ind = &H3260
         len = 0
         Index_LUT(ind).Name = "GainSwitchMode"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -498,7 +495,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3261S
+        ind = &H3261
         len = 0
         Index_LUT(ind).Name = "GainSwtSrc"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -507,7 +504,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3262S
+        ind = &H3262
         len = 0
         Index_LUT(ind).Name = "GainSwtBlndPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -516,7 +513,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3263S
+        ind = &H3263
         len = 0
         Index_LUT(ind).Name = "GainSwtDelay"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -525,7 +522,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3264S
+        ind = &H3264
         len = 0
         Index_LUT(ind).Name = "GainSwt3rdPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -534,7 +531,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3265S
+        ind = &H3265
         ' Four i32 elements at sub-indices 1 to 4. GainSwtHyst at 0x3266 has the same four-element
         ' i32 shape. Only its sub-index 0 type differs: u8 there, i16 here.
         len = 4
@@ -549,7 +546,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(3) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(3) = Table.R_WType.ReadWrite
         Index_LUT(ind).DataType(4) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(4) = Table.R_WType.ReadWrite
 
-        ind = &H3266S
+        ind = &H3266
         len = 4
         Index_LUT(ind).Name = "GainSwtHyst"
         Index_LUT(ind).ObjectCode = Table.OBType.ARRAY
@@ -563,7 +560,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(4) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(4) = Table.R_WType.ReadWrite
 
         'Commutation Object
-        ind = &H3280S
+        ind = &H3280
         len = 0
         Index_LUT(ind).Name = "Commut_IniMode"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -572,7 +569,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3281S
+        ind = &H3281
         len = 0
         Index_LUT(ind).Name = "Commut_IniTCur"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -581,7 +578,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3282S
+        ind = &H3282
         len = 0
         Index_LUT(ind).Name = "Commut_IniTime"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -590,7 +587,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3283S
+        ind = &H3283
         len = 0
         Index_LUT(ind).Name = "Commut_CfgBits"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -599,7 +596,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3284S
+        ind = &H3284
         len = 0
         Index_LUT(ind).Name = "Commut_HallSource"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -608,7 +605,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3285S
+        ind = &H3285
         len = 0
         Index_LUT(ind).Name = "Commut_CntPerCycle"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -617,7 +614,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3286S
+        ind = &H3286
         ' 64 float elements at sub-indices 1 to 64. Sub-index 0 is a read-only i16, and the array
         ' has 65 slots in all.
         len = 64
@@ -635,7 +632,7 @@ Partial Public Class Table
             Index_LUT(ind).DataType(used) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(used) = Table.R_WType.ReadWrite
         Next
 
-        ind = &H328ES
+        ind = &H328E
         len = 0
         Index_LUT(ind).Name = "Continuous_Current_F32"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -644,7 +641,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H328FS
+        ind = &H328F
         len = 0
         Index_LUT(ind).Name = "Peak_Current_F32"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -653,7 +650,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3290S
+        ind = &H3290
         len = 0
         Index_LUT(ind).Name = "CtrlFunc_CurI2TPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -662,7 +659,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3291S
+        ind = &H3291
         len = 0
         Index_LUT(ind).Name = "CtrlFunc_CurErrWdw"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -671,7 +668,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3292S
+        ind = &H3292
         len = 0
         Index_LUT(ind).Name = "CtrlFunc_CurErrPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -681,7 +678,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Hard Stop
-        ind = &H3293S
+        ind = &H3293
         len = 0
         Index_LUT(ind).Name = "CtrlFunc_HrdStpCur"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -690,7 +687,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3294S
+        ind = &H3294
         len = 0
         Index_LUT(ind).Name = "CtrlFunc_HrdStpPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -699,7 +696,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3295S
+        ind = &H3295
         len = 0
         Index_LUT(ind).Name = "MCP_CtrlFunc_CtrlReg"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -708,7 +705,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3296S
+        ind = &H3296
         len = 0
         Index_LUT(ind).Name = "MCP_CtrlFunc_BoxCarSmplCnt"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -718,7 +715,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Motor Stuck
-        ind = &H3298S
+        ind = &H3298
         len = 0
         Index_LUT(ind).Name = "MtrStuckCur"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -727,7 +724,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H3299S
+        ind = &H3299
         len = 0
         Index_LUT(ind).Name = "MtrStuckVel"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -736,7 +733,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H329AS
+        ind = &H329A
         len = 0
         Index_LUT(ind).Name = "MtrStuckPrd"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -746,7 +743,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Backlash Compensation
-        ind = &H329BS
+        ind = &H329B
         len = 0
         Index_LUT(ind).Name = "Back Position"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -755,7 +752,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H329CS
+        ind = &H329C
         len = 0
         Index_LUT(ind).Name = "Back Period "
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -765,7 +762,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Position OPP
-        ind = &H329DS
+        ind = &H329D
         ' Two i32 elements at sub-indices 1 and 2, with a u16 at sub-index 0. This gives three
         ' slots for a len of 2.
         len = 2
@@ -779,7 +776,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(2) = Table.DType.Datatype_i32 : Index_LUT(ind).AccessTypes(2) = Table.R_WType.ReadWrite
 
         'Velocity OVP
-        ind = &H329ES
+        ind = &H329E
         len = 0
         Index_LUT(ind).Name = "VelOVP"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -789,7 +786,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Hard Limit Option
-        ind = &H32A0S
+        ind = &H32A0
         len = 0
         Index_LUT(ind).Name = "FwdLimit Option"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -798,7 +795,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H32A1S
+        ind = &H32A1
         len = 0
         Index_LUT(ind).Name = "BwdLimit Option"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -807,7 +804,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H32A2S
+        ind = &H32A2
         len = 0
         Index_LUT(ind).Name = "HardStop Option"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -817,7 +814,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Holding breaking
-        ind = &H32A9S
+        ind = &H32A9
         len = 0
         Index_LUT(ind).Name = "Holding break threshold velocity"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -826,7 +823,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H32AAS
+        ind = &H32AA
         len = 0
         Index_LUT(ind).Name = "Holding break timeout"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -836,7 +833,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u32 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
         'Homing Method
-        ind = &H32C0S
+        ind = &H32C0
         len = 0
         ' The four homing entries at 0x32C0 to 0x32C3 are all marked ReadOnly, so the table lists
         ' them for reading only.
@@ -847,7 +844,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32C1S
+        ind = &H32C1
         len = 0
         Index_LUT(ind).Name = "HmCfgBits"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -856,7 +853,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32C2S
+        ind = &H32C2
         len = 0
         Index_LUT(ind).Name = "HmFSM"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -865,7 +862,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32C3S
+        ind = &H32C3
         len = 0
         Index_LUT(ind).Name = "HmErrCode"
         Index_LUT(ind).ObjectCode = Table.OBType.VAR
@@ -874,7 +871,7 @@ Partial Public Class Table
         ReDim Index_LUT(ind).AccessTypes(len)
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_u16 : Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32C4S
+        ind = &H32C4
         ' This uses the largest len a Byte allows. ReDim(255) yields 256 slots: sub-index 0 as a
         ' read-only u8, then 255 string elements at sub-indices 1 to 255.
         len = 255
@@ -890,7 +887,7 @@ Partial Public Class Table
             Index_LUT(ind).DataType(used) = Table.DType.Datatype_String : Index_LUT(ind).AccessTypes(used) = Table.R_WType.[ReadOnly]
         Next
 
-        ind = &H32C8S
+        ind = &H32C8
         len = 0
         ' The entries from here on keep DataType(0) and AccessTypes(0) on separate lines, but they
         ' fill the same slot 0 as the one-line form used above.
@@ -902,7 +899,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i32 ' Define the datatype
         Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32C9S
+        ind = &H32C9
         len = 0
         Index_LUT(ind).Name = "HrdStpBwdPos" '[Name]
         Index_LUT(ind).ObjectCode = Table.OBType.VAR ' VAR, RECORD, ARRAY
@@ -912,7 +909,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_i32 ' Define the datatype
         Index_LUT(ind).AccessTypes(0) = Table.R_WType.[ReadOnly]
 
-        ind = &H32CCS
+        ind = &H32CC
         len = 0
         ' This is a separate index from CtrlFunc_HrdStpCur at 0x3293. Entries are keyed by index,
         ' so a change meant for one does not reach the other.
@@ -924,7 +921,7 @@ Partial Public Class Table
         Index_LUT(ind).DataType(0) = Table.DType.Datatype_float
         Index_LUT(ind).AccessTypes(0) = Table.R_WType.ReadWrite
 
-        ind = &H32CFS
+        ind = &H32CF
         ' Two i8 elements. The loop below runs to len, so it follows any change to the count.
         ' Every sub-index, including 0, is marked ReadOnly.
         len = 2

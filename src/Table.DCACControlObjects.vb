@@ -11,16 +11,13 @@ Partial Public Class Table
     ''' </summary>
     Private Sub Table3100()
 
-        ' Each index is written with the S suffix, which makes it a Short literal. That only works
-        ' up to &H7FFF, because a higher value would be negative and could not be stored in this
-        ' UInt16.
         Dim Index As UInt16
         ' SubIndex is the highest subindex of the current entry, not a count. It is reset for
         ' every entry and must be set before the ReDim lines that use it.
         Dim SubIndex As Byte
 
         '**********************************************************
-        Index = &H3100S
+        Index = &H3100
         SubIndex = 0
 
         Index_LUT(Index).Name = "MCD1 ExtEnableIgnore"
@@ -38,7 +35,7 @@ Partial Public Class Table
         Index_LUT(Index).DataType(0) = [DType].Datatype_u16
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
-        Index = &H3120S
+        Index = &H3120
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint VqRef"
@@ -52,7 +49,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H3121S
+        Index = &H3121
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint VdRef"
@@ -64,7 +61,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H3122S
+        Index = &H3122
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint IdRefSoft"
@@ -76,7 +73,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H3123S
+        Index = &H3123
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint IqRefAux"
@@ -90,7 +87,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3124S
+        Index = &H3124
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint VelRefAux"
@@ -102,7 +99,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3125S
+        Index = &H3125
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint PosRefAux"
@@ -115,7 +112,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H3126S
+        Index = &H3126
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint IqTgt"
@@ -127,7 +124,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3127S
+        Index = &H3127
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint IdTgt"
@@ -139,7 +136,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3128S
+        Index = &H3128
         SubIndex = 0
 
         Index_LUT(Index).Name = "SetPoint VelTgt"
@@ -153,7 +150,7 @@ Partial Public Class Table
 
         '**********************************************************
 
-        Index = &H3140S
+        Index = &H3140
         ' A record with subentries 0 to 2, so the arrays below get three elements.
         SubIndex = 2
 
@@ -174,7 +171,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(2) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H3150S
+        Index = &H3150
         SubIndex = 0
 
         ' The Loop entries &H3150 to &H315A are all read-only. AccDmd, AccFdb and AccErr are i32,
@@ -188,7 +185,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3151S
+        Index = &H3151
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop VdDmd"
@@ -200,7 +197,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3152S
+        Index = &H3152
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop IdDmd"
@@ -212,7 +209,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3153S
+        Index = &H3153
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop AccDmd"
@@ -224,7 +221,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3154S
+        Index = &H3154
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop AccFdb"
@@ -236,7 +233,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3155S
+        Index = &H3155
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop AccErr"
@@ -248,7 +245,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3156S
+        Index = &H3156
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop IdFdb"
@@ -260,7 +257,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3157S
+        Index = &H3157
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop IaFdb"
@@ -272,7 +269,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3158S
+        Index = &H3158
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop IbFdb"
@@ -284,7 +281,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H3159S
+        Index = &H3159
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop ThetaElec"
@@ -296,7 +293,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H315AS
+        Index = &H315A
         SubIndex = 0
 
         Index_LUT(Index).Name = "Loop GainSetIndex"
@@ -309,7 +306,7 @@ Partial Public Class Table
         '**********************************************************
 
         '**********************************************************
-        Index = &H3180S
+        Index = &H3180
         SubIndex = 0
 
         ' Homing entries &H3180 to &H3182 are read-only: state and error code as u16, and HmDelta
@@ -322,7 +319,7 @@ Partial Public Class Table
         Index_LUT(Index).DataType(0) = [Dtype].Datatype_u16
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
-        Index = &H3181S
+        Index = &H3181
         SubIndex = 0
 
         Index_LUT(Index).Name = "Hm_ErrorCode"
@@ -333,7 +330,7 @@ Partial Public Class Table
         Index_LUT(Index).DataType(0) = [Dtype].Datatype_u16
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
-        Index = &H3182S
+        Index = &H3182
         SubIndex = 0
 
         Index_LUT(Index).Name = "Hm_HmDelta"
@@ -345,7 +342,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A0S
+        Index = &H31A0
         SubIndex = 0
 
         ' The phase alignment entries &H31A0 to &H31A7 are all read-only. Positions are i32,
@@ -359,7 +356,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A1S
+        Index = &H31A1
         SubIndex = 0
 
         Index_LUT(Index).Name = "StsBits"
@@ -371,7 +368,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A2S
+        Index = &H31A2
         SubIndex = 0
 
         Index_LUT(Index).Name = "ThetaSet"
@@ -383,7 +380,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A3S
+        Index = &H31A3
         SubIndex = 0
 
         Index_LUT(Index).Name = "ThetaOffset"
@@ -395,7 +392,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A4S
+        Index = &H31A4
         SubIndex = 0
 
         Index_LUT(Index).Name = "ZeroPos"
@@ -407,7 +404,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A5S
+        Index = &H31A5
         SubIndex = 0
 
         Index_LUT(Index).Name = "HallEdgePos"
@@ -419,7 +416,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A6S
+        Index = &H31A6
         SubIndex = 0
 
         Index_LUT(Index).Name = "HallCode"
@@ -432,7 +429,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.[ReadOnly]
         '**********************************************************
 
-        Index = &H31A7S
+        Index = &H31A7
         SubIndex = 0
 
         Index_LUT(Index).Name = "PhaseZero_Error"
@@ -445,7 +442,7 @@ Partial Public Class Table
 
         '**********************************************************
 
-        Index = &H31C0S
+        Index = &H31C0
         SubIndex = 0
 
         ' The test signal generator entries &H31C0 to &H31C4 are the only VAR group in this table
@@ -460,7 +457,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H31C1S
+        Index = &H31C1
         SubIndex = 0
 
         Index_LUT(Index).Name = "Type"
@@ -472,7 +469,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H31C2S
+        Index = &H31C2
         SubIndex = 0
 
         Index_LUT(Index).Name = "Amp"
@@ -484,7 +481,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H31C3S
+        Index = &H31C3
         SubIndex = 0
 
         Index_LUT(Index).Name = "Offset"
@@ -496,7 +493,7 @@ Partial Public Class Table
         Index_LUT(Index).AccessTypes(0) = R_WType.ReadWrite
         '**********************************************************
 
-        Index = &H31C4S
+        Index = &H31C4
         SubIndex = 0
 
         Index_LUT(Index).Name = "Freq"
@@ -511,7 +508,7 @@ Partial Public Class Table
         '*****************************************************************************************
         '   ENCODER OBJECTS
         '*****************************************************************************************
-        Index = &H31E0S
+        Index = &H31E0
         ' Eight subentries (0 to 7). The loops below assume this bound, so a change here must be
         ' matched by the loop ranges and by the type split.
         SubIndex = 7
