@@ -1,4 +1,4 @@
-''' <summary>Jobs 3 and 4: the TCP bridge server and the TCP client, on loopback.</summary>
+''' <summary>The TCP bridge server and the TCP client, on loopback.</summary>
 Public Class BridgeTests
     Private Const TcpPort As Integer = 47310
 

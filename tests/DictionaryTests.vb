@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 7: the packet, the object dictionary and the object addresses.</summary>
+''' <summary>The packet, the object dictionary and the object addresses.</summary>
 Public Class DictionaryTests
     <Fact>
     Public Sub PacketParsesSerializesAndDisplays()

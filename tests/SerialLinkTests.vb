@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 and 2, the serial link and its supervision, over a socat pair.</summary>
+''' <summary>The serial link and its supervision, over a socat pair.</summary>
 Public Class SerialLinkTests
     <Fact>
     Public Sub LinkSendsFramesAndRaisesPacketsAndEvents()
